@@ -386,6 +386,14 @@ namespace FenlaNo
         [System.Runtime.InteropServices.DispIdAttribute(73)]
         [System.Runtime.InteropServices.PreserveSigAttribute()]
         bool SetTimeCont(int rt, int rm, int rc, int wm, int wc);
+        
+        /// <summary>
+        /// DispId -552 is the standard DISPID_ABOUTBOX that ActiveX controls expose for their About
+        /// dialog.
+        /// </summary>
+        [System.Runtime.InteropServices.DispIdAttribute(-552)]
+        [System.Runtime.InteropServices.PreserveSigAttribute()]
+        void AboutBox();
     }
 
     /// <summary>
@@ -818,8 +826,7 @@ namespace FenlaNo
         public virtual extern bool SetTimeCont(int rt, int rm, int rc, int wm, int wc);
         
         /// <summary>
-        /// DispId -552 is the standard OLE About-box id. It appears only on the class, not in
-        /// _DPelreroDriverCmd, so it can be called only through the class type.
+        /// DispId -552 is the standard OLE About-box id, the same as AboutBox in _DPelreroDriverCmd.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(-552)]
