@@ -765,6 +765,43 @@ namespace AxFenlaNo
             {
             }
         }
+        /// <summary>
+        /// AxHost can host an ActiveX control only on Windows. Elsewhere the control is created
+        /// once through CreateObject by the ProgId of the CoClass in FenlaNo, with no window of its
+        /// own.
+        /// </summary>
+        protected override void CreateHandle()
+        {
+            if ((System.Environment.OSVersion.Platform == System.PlatformID.Win32NT))
+            {
+                base.CreateHandle();
+                return;
+            }
+            if ((this.ocx != null))
+            {
+                return;
+            }
+            try
+            {
+                // As in AttachInterfaces, a failure is discarded and ocx stays null. CreateSink
+                // then follows, as AxHost calls it after AttachInterfaces.
+                this.ocx = ((FenlaNo._DPelreroDriverCmd)(Microsoft.VisualBasic.Interaction.CreateObject("FenlaNo.PelreroDriverCmd", "")));
+                this.CreateSink();
+            }
+            catch (System.Exception )
+            {
+            }
+        }
+        /// <summary>
+        /// Off Windows the control has no window to show or hide.
+        /// </summary>
+        protected override void SetVisibleCore(bool value)
+        {
+            if ((System.Environment.OSVersion.Platform == System.PlatformID.Win32NT))
+            {
+                base.SetVisibleCore(value);
+            }
+        }
     }
     /// <summary>
     /// With ClassInterfaceType.None, COM sees only the _DPelreroDriverCmdEvents interface that this
