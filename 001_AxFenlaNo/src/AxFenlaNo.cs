@@ -768,7 +768,8 @@ namespace AxFenlaNo
         /// <summary>
         /// AxHost can host an ActiveX control only on Windows. Elsewhere the control is created
         /// once through CreateObject by the ProgId of the CoClass in FenlaNo, with no window of its
-        /// own.
+        /// own and no event sink: there ConnectionPointCookie throws from its constructor and
+        /// again from its finalizer, which ends the process.
         /// </summary>
         protected override void CreateHandle()
         {
@@ -783,10 +784,8 @@ namespace AxFenlaNo
             }
             try
             {
-                // As in AttachInterfaces, a failure is discarded and ocx stays null. CreateSink
-                // then follows, as AxHost calls it after AttachInterfaces.
+                // As in AttachInterfaces, a failure is discarded and ocx stays null.
                 this.ocx = ((FenlaNo._DPelreroDriverCmd)(Microsoft.VisualBasic.Interaction.CreateObject("FenlaNo.PelreroDriverCmd", "")));
-                this.CreateSink();
             }
             catch (System.Exception )
             {
