@@ -35,10 +35,12 @@ namespace DriveStandIn
         bool motionFlagsCleared;
 
         // Motion: a run starts at startPosition at runStart (seconds on clock) with runRpm; a run
-        // toward the setpoint ends there, any other runs until it is halted.
+        // toward the setpoint ends at target, the setpoint when it started; any other runs until
+        // it is halted.
         readonly Stopwatch clock = Stopwatch.StartNew();
         double startPosition, runStart, runRpm, moveDistance;
         bool toSetpoint;
+        int target;
         int setpointPosition;
 
         readonly short[] loggingSetting = new short[6];
@@ -54,16 +56,16 @@ namespace DriveStandIn
         double ActualPosition()
         {
             double position = startPosition + runRpm * encoderCountPerRound / 60.0 * (clock.Elapsed.TotalSeconds - runStart);
-            if (toSetpoint && (runRpm > 0 ? position >= setpointPosition : runRpm < 0 && position <= setpointPosition))
+            if (toSetpoint && (runRpm > 0 ? position >= target : runRpm < 0 && position <= target))
             {
-                return setpointPosition;
+                return target;
             }
             return position;
         }
 
         bool Moving()
         {
-            return runRpm != 0 && (!toSetpoint || ActualPosition() != setpointPosition);
+            return runRpm != 0 && (!toSetpoint || ActualPosition() != target);
         }
 
         float ActualVelocity()
@@ -82,6 +84,7 @@ namespace DriveStandIn
             runStart = clock.Elapsed.TotalSeconds;
             runRpm = rpm;
             toSetpoint = toward;
+            target = setpointPosition;
             motionFlagsCleared = false;
         }
 
