@@ -10,8 +10,8 @@ namespace AxFenlaNo
     {
         /// <summary>
         /// Typed reference to the hosted control. It is null from construction until
-        /// AttachInterfaces runs, so no member may be called from the constructor or before the
-        /// control has been created on its form.
+        /// AttachInterfaces runs (off Windows, CreateHandle), so no member may be called from the
+        /// constructor or before the control has been created on its form.
         /// </summary>
         private FenlaNo._DPelreroDriverCmd ocx;
         private AxPelreroDriverCmdEventMulticaster eventMulticaster;
@@ -749,15 +749,15 @@ namespace AxFenlaNo
         }
         /// <summary>
         /// Runs before any wrapper member can succeed, because it is the only place ocx is
-        /// assigned.
+        /// assigned on Windows.
         /// </summary>
         protected override void AttachInterfaces()
         {
             try
             {
-                // This is the only place ocx is assigned. If GetOcx returns an object that does
-                // not implement _DPelreroDriverCmd, the cast throws, the exception is discarded and
-                // ocx stays null. Every wrapper member below then throws
+                // This is the only place ocx is assigned on Windows. If GetOcx returns an object
+                // that does not implement _DPelreroDriverCmd, the cast throws, the exception is
+                // discarded and ocx stays null. Every wrapper member below then throws
                 // InvalidActiveXStateException instead of reaching the driver.
                 this.ocx = ((FenlaNo._DPelreroDriverCmd)(this.GetOcx()));
             }
