@@ -902,15 +902,14 @@ namespace FenlaNo
             }
 
         /// <summary>
-        /// Runs the finalization cleanup right away instead of waiting for the GC.
+        /// Runs the finalization cleanup right away.
         /// </summary>
         public void Dispose()
             {
-            // This runs before SuppressFinalize. If cleanup throws, the finalizer stays registered
-            // and the GC can still run it.
+            // Finalize is a plain method here, since C# lets no destructor share its name: the GC
+            // never runs this cleanup, only Dispose does.
             Finalize();
-            // Cleanup is already done, so this stops the GC from running the finalizer a second
-            // time.
+            // With no destructor, this only tells the GC there is nothing left to run.
             System.GC.SuppressFinalize(this);
             }
 
