@@ -31,6 +31,7 @@ Public Class Form1
         ' Connection state lives in the button caption, so this text must match the designer
         ' caption exactly.
         If (btnConnect.Text = "连接") Then
+            If Not IsNumeric(cbBaud.Text) Then Exit Sub
             ' Index 0 maps to port 1, so index 3 opens com4.
             bl = Me.AxPelreroDriverCmd1.OpenCom((cbCom.SelectedIndex + 1), Int(cbBaud.Text), 8, 0, 0)
             ' Only the echo test result decides whether the link counts as connected.
@@ -39,6 +40,8 @@ Public Class Form1
                 btnConnect.Text = "断开"
                 btnConnect.BackColor = Color.Lime
                 Timer1.Enabled = True
+            Else
+                Me.AxPelreroDriverCmd1.CloseCom()
             End If
         Else
             Me.AxPelreroDriverCmd1.CloseCom()
@@ -49,16 +52,19 @@ Public Class Form1
     End Sub
 
     Private Sub btnSetVel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetVel.Click
+        If Not IsNumeric(txtVel.Text) Then Exit Sub
         AxPelreroDriverCmd1.PutSProfileParameter(Int(txtVel.Text), 50, 50)
 
     End Sub
 
     Private Sub btnRelative_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRelative.Click
+        If Not IsNumeric(txtDis.Text) Then Exit Sub
         AxPelreroDriverCmd1.MoveRelative(Int(txtDis.Text))
         AxPelreroDriverCmd1.Go()
     End Sub
 
     Private Sub btnAbsolute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbsolute.Click
+        If Not IsNumeric(txtDis.Text) Then Exit Sub
         AxPelreroDriverCmd1.MoveAbsolute(Int(txtDis.Text))
         AxPelreroDriverCmd1.Go()
     End Sub

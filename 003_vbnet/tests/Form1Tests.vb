@@ -105,6 +105,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyOrNonNumericFieldIsIgnored()
+        form.cbBaud.Text = ""
+        form.btnConnect.PerformClick()
+        Assert.Equal("连接", form.btnConnect.Text)
+
+        form.cbBaud.Text = "115200"
+        ConnectEnableAndSetTheSpeed()
+        form.txtVel.Text = ""
+        form.btnSetVel.PerformClick()
+        form.txtDis.Text = "abc"
+        form.btnRelative.PerformClick()
+        form.btnAbsolute.PerformClick()
+        Pump(600)
+        Assert.Equal("0", form.txtDisDisp.Text)
+        Assert.Equal("0", form.txtVelDisp.Text)
+    End Sub
+
+    <Fact>
     Public Sub EmergencyStopHaltsAMoveShortOfItsTarget()
         ConnectEnableAndSetTheSpeed()
         form.btnRelative.PerformClick()
