@@ -126,11 +126,15 @@ namespace vcnet
 			if (btnConnect.Text == "连接")
 			{
 				this.axPelreroDriverCmd1.OpenCom(2, 115200, 8, 0, 0);
-				// The caption switches only when the echo test returns true; otherwise it stays
-				// unchanged and the next click calls OpenCom again.
+				// The caption switches only when the echo test returns true; otherwise the port is
+				// closed again and the caption stays unchanged.
 				if (this.axPelreroDriverCmd1.EchoTesting() == Cmdset)
 				{
 					btnConnect.Text = "断开";
+				}
+				else
+				{
+					this.axPelreroDriverCmd1.CloseCom();
 				}
 			}
 			else
