@@ -31,7 +31,7 @@ namespace vcnet
 			{
 				// If InitializeComponent throws, controls already created are disposed before the
 				// exception leaves the constructor.
-				if (initialized == false)
+				if (!initialized)
 				{
 					base.Dispose(true);
 				}
@@ -42,11 +42,7 @@ namespace vcnet
 		{
 			if (components != null)
 			{
-				System.IDisposable disposable = components;
-				if (disposable != null)
-				{
-					disposable.Dispose();
-				}
+				components.Dispose();
 			}
 		}
 
@@ -56,8 +52,7 @@ namespace vcnet
 		/// </summary>
 		private void InitializeComponent()
 		{
-			System.ComponentModel.ComponentResourceManager resources = null;
-			resources = new System.ComponentModel.ComponentResourceManager(typeof(Form1));
+			System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(Form1));
 			this.axPelreroDriverCmd1 = new AxFenlaNo.AxPelreroDriverCmd();
 			this.btnConnect = new System.Windows.Forms.Button();
 			this.btnEnable = new System.Windows.Forms.Button();
@@ -120,7 +115,6 @@ namespace vcnet
 
 		private void btnConnect_Click(object sender, EventArgs e)
 		{
-			bool Cmdset = true;
 			// The caption doubles as the connection state, so it must match the text set in
 			// InitializeComponent exactly.
 			if (btnConnect.Text == "连接")
@@ -128,7 +122,7 @@ namespace vcnet
 				this.axPelreroDriverCmd1.OpenCom(2, 115200, 8, 0, 0);
 				// The caption switches only when the echo test returns true; otherwise the port is
 				// closed again and the caption stays unchanged.
-				if (this.axPelreroDriverCmd1.EchoTesting() == Cmdset)
+				if (this.axPelreroDriverCmd1.EchoTesting())
 				{
 					btnConnect.Text = "断开";
 				}
@@ -162,7 +156,7 @@ namespace vcnet
 				{
 					DisposeComponents();
 				}
-			finally
+				finally
 				{
 					base.Dispose(true);
 				}
