@@ -876,15 +876,9 @@ namespace FenlaNo
         /// </summary>
         private void Init()
             {
-            global::System.Runtime.InteropServices.ComTypes.IConnectionPoint tmp = null;
-            // The byte-array Guid constructor needs exactly 16 bytes, or it throws
-            // ArgumentException. These bytes must be the IID of the outgoing interface the control
-            // fires.
-            System.Guid  g = new System.Guid(new byte[]{118, 175, 116, 235, 177, 141, 203, 79, 177, 225, 82, 124, 98, 127, 191, 182});
-            m_ConnectionPointContainer.FindConnectionPoint(ref  g, out tmp);
-            // FindConnectionPoint already returns this type, so the cast cannot fail on a non-null
-            // value.
-            m_ConnectionPoint = (global::System.Runtime.InteropServices.ComTypes.IConnectionPoint) tmp;
+            // The IID of the outgoing interface the control fires.
+            System.Guid g = typeof(_DPelreroDriverCmdEvents).GUID;
+            m_ConnectionPointContainer.FindConnectionPoint(ref g, out m_ConnectionPoint);
             // Created only after the lookup succeeds, so a failed lookup leaves this list null.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
             }
