@@ -35,8 +35,8 @@ Partial Class Form1
         Me.btnAbsolute = New System.Windows.Forms.Button
         Me.btnRelative = New System.Windows.Forms.Button
         Me.btnSetVel = New System.Windows.Forms.Button
-        Me.txtVelDisp = New System.Windows.Forms.TextBox
         Me.txtDisDisp = New System.Windows.Forms.TextBox
+        Me.txtVelDisp = New System.Windows.Forms.TextBox
         Me.txtVel = New System.Windows.Forms.TextBox
         Me.txtDis = New System.Windows.Forms.TextBox
         Me.Label10 = New System.Windows.Forms.Label
@@ -148,8 +148,8 @@ Partial Class Form1
         Me.GroupBox2.Controls.Add(Me.btnAbsolute)
         Me.GroupBox2.Controls.Add(Me.btnRelative)
         Me.GroupBox2.Controls.Add(Me.btnSetVel)
-        Me.GroupBox2.Controls.Add(Me.txtVelDisp)
         Me.GroupBox2.Controls.Add(Me.txtDisDisp)
+        Me.GroupBox2.Controls.Add(Me.txtVelDisp)
         Me.GroupBox2.Controls.Add(Me.txtVel)
         Me.GroupBox2.Controls.Add(Me.txtDis)
         Me.GroupBox2.Controls.Add(Me.Label10)
@@ -206,21 +206,21 @@ Partial Class Form1
         Me.btnSetVel.Text = "设置速度"
         Me.btnSetVel.UseVisualStyleBackColor = True
         '
-        'txtVelDisp
-        '
-        Me.txtVelDisp.Location = New System.Drawing.Point(90, 118)
-        Me.txtVelDisp.Name = "txtVelDisp"
-        Me.txtVelDisp.ReadOnly = True
-        Me.txtVelDisp.Size = New System.Drawing.Size(83, 21)
-        Me.txtVelDisp.TabIndex = 6
-        '
         'txtDisDisp
         '
-        Me.txtDisDisp.Location = New System.Drawing.Point(90, 91)
+        Me.txtDisDisp.Location = New System.Drawing.Point(90, 118)
         Me.txtDisDisp.Name = "txtDisDisp"
         Me.txtDisDisp.ReadOnly = True
         Me.txtDisDisp.Size = New System.Drawing.Size(83, 21)
         Me.txtDisDisp.TabIndex = 6
+        '
+        'txtVelDisp
+        '
+        Me.txtVelDisp.Location = New System.Drawing.Point(90, 91)
+        Me.txtVelDisp.Name = "txtVelDisp"
+        Me.txtVelDisp.ReadOnly = True
+        Me.txtVelDisp.Size = New System.Drawing.Size(83, 21)
+        Me.txtVelDisp.TabIndex = 6
         '
         'txtVel
         '
@@ -342,8 +342,8 @@ Partial Class Form1
     Friend WithEvents btnDisable As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtVelDisp As System.Windows.Forms.TextBox
     Friend WithEvents txtDisDisp As System.Windows.Forms.TextBox
+    Friend WithEvents txtVelDisp As System.Windows.Forms.TextBox
     Friend WithEvents txtVel As System.Windows.Forms.TextBox
     Friend WithEvents txtDis As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label

@@ -72,12 +72,10 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim vel, VelErr As Single
         AxPelreroDriverCmd1.GetVelocity(vel, VelErr)
-        ' txtDisDisp sits on the speed row and txtVelDisp on the position row, so their names are
-        ' crossed but the layout is right.
-        txtDisDisp.Text = vel.ToString
+        txtVelDisp.Text = vel.ToString
         Dim PosErr, ActPos As Integer
         AxPelreroDriverCmd1.GetPosition(ActPos, PosErr)
-        txtVelDisp.Text = ActPos.ToString
+        txtDisDisp.Text = ActPos.ToString
     End Sub
 
 

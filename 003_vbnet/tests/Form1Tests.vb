@@ -91,17 +91,17 @@ Public Class Form1Tests
         ConnectEnableAndSetTheSpeed()
         form.btnRelative.PerformClick()
         Pump(700)
-        Assert.Equal("500", form.txtDisDisp.Text)
+        Assert.Equal("500", form.txtVelDisp.Text)
         Pump(1300)
-        Assert.Equal("0", form.txtDisDisp.Text)
-        Assert.Equal("100000", form.txtVelDisp.Text)
+        Assert.Equal("0", form.txtVelDisp.Text)
+        Assert.Equal("100000", form.txtDisDisp.Text)
 
         form.txtDis.Text = "40000"
         form.btnAbsolute.PerformClick()
         Pump(600)
-        Assert.Equal("-500", form.txtDisDisp.Text)
+        Assert.Equal("-500", form.txtVelDisp.Text)
         Pump(1000)
-        Assert.Equal("40000", form.txtVelDisp.Text)
+        Assert.Equal("40000", form.txtDisDisp.Text)
     End Sub
 
     <Fact>
@@ -118,8 +118,8 @@ Public Class Form1Tests
         form.btnRelative.PerformClick()
         form.btnAbsolute.PerformClick()
         Pump(600)
-        Assert.Equal("0", form.txtDisDisp.Text)
         Assert.Equal("0", form.txtVelDisp.Text)
+        Assert.Equal("0", form.txtDisDisp.Text)
     End Sub
 
     <Fact>
@@ -129,7 +129,7 @@ Public Class Form1Tests
         Pump(300)
         form.btnStop.PerformClick()
         Pump(1200)
-        Assert.Equal("0", form.txtDisDisp.Text)
-        Assert.InRange(CInt(form.txtVelDisp.Text), 1, 99999)
+        Assert.Equal("0", form.txtVelDisp.Text)
+        Assert.InRange(CInt(form.txtDisDisp.Text), 1, 99999)
     End Sub
 End Class
